@@ -166,6 +166,7 @@ Public Class frmPadGhost
         If NumLock Then
             SendKeys.SendWait("7")
         Else
+            keybd_event(36, 0, 0, 0)
         End If
     End Sub
     Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click

@@ -1,0 +1,76 @@
+Public Class SlideTests
+
+    <Fact>
+    Public Sub PointerAtTheEdgeSlidesThePadInOnce()
+        Using program As New PadProgram
+            Dim pad = program.Pad
+            program.SlideIn()
+            Assert.Equal(program.Start - 189, pad.Location.X)
+
+            ' While the pad is out, the edge does not start the slide again.
+            Dim ticks As Integer
+            AddHandler pad.Timer2.Tick, Sub() ticks += 1
+            PadProgram.MoveTo(New Point(program.Area.Width - 1, 10))
+            PadProgram.WaitUntil(Function() ticks >= 2)
+            Assert.False(pad.Timer1.Enabled)
+            Assert.Equal(program.Start - 189, pad.Location.X)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub LeavingThePadSlidesItOutAfterThreeSecondsUnlessThePointerComesBack()
+        Using program As New PadProgram
+            Dim pad = program.Pad
+            program.SlideIn()
+            program.EnterPad()
+            program.LeavePad()
+            Assert.True(pad.Timer3.Enabled)
+            program.EnterPad()
+            Assert.False(pad.Timer3.Enabled)
+
+            program.LeavePad()
+            Dim clock = Stopwatch.StartNew()
+            PadProgram.WaitUntil(Function() pad.Location.X = program.Start AndAlso Not pad.Timer4.Enabled)
+            Assert.InRange(clock.ElapsedMilliseconds, 2900, 6000)
+
+            ' Back in its place, the pad slides in again from the edge.
+            program.SlideIn()
+            Assert.Equal(program.Start - 189, pad.Location.X)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub SpeedSetsTheStepAndTheSlideLength()
+        Using program As New PadProgram
+            Dim pad = program.Pad
+            For Each speed In {(pad.MediaToolStripMenuItem, 186), (pad.AltaToolStripMenuItem, 180), (pad.BassaToolStripMenuItem, 189)}
+                program.Click(speed.Item1)
+                program.SlideIn()
+                Assert.Equal(program.Start - speed.Item2, pad.Location.X)
+                program.EnterPad()
+                program.LeavePad()
+                PadProgram.WaitUntil(Function() pad.Location.X = program.Start AndAlso Not pad.Timer4.Enabled)
+            Next
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub PinKeepsThePadInViewUntilItIsUnpinned()
+        Using program As New PadProgram
+            Dim pad = program.Pad
+            program.SlideIn()
+            program.Click(pad.BloccaSbloccaToolStripMenuItem)
+            Assert.False(pad.Timer2.Enabled)
+            Assert.Equal(program.Area.Width - 176, pad.Location.X)
+            program.EnterPad()
+            program.LeavePad()
+            Assert.False(pad.Timer3.Enabled)
+
+            program.Click(pad.BloccaSbloccaToolStripMenuItem)
+            Assert.True(pad.Timer2.Enabled)
+            program.EnterPad()
+            program.LeavePad()
+            PadProgram.WaitUntil(Function() pad.Location.X = program.Area.Width - 176 + 189 AndAlso Not pad.Timer4.Enabled)
+        End Using
+    End Sub
+End Class

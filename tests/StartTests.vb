@@ -1,0 +1,26 @@
+Public Class StartTests
+
+    <Fact>
+    Public Sub StartWaitsPastTheRightEdgeWithNumLockOff()
+        Using program As New PadProgram
+            Dim pad = program.Pad
+            Assert.True(pad.Visible)
+            Assert.Equal(New Point(program.Start, program.Area.Height \ 2 - 65), pad.Location)
+            Assert.True(pad.NotifyIcon1.Visible)
+            Assert.Equal({"Blocca/Sblocca", "Velocità animazione", "Info su...", "Esci"},
+                         pad.NotifyIcon1.ContextMenuStrip.Items.Cast(Of ToolStripItem).Select(Function(i) i.Text))
+            Assert.Equal(Color.Red, pad.Button1.ForeColor)
+            Assert.Equal({"Ins", "Fine", "Giù", "P.giù", "Sinistra", "Destra", "P.sù", "Sù", "Diagonale", "Canc"},
+                         {pad.Button15, pad.Button12, pad.Button13, pad.Button17, pad.Button9, pad.Button14, pad.Button11, pad.Button7, pad.Button6, pad.Button4}.Select(Function(b) b.Text))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub EsciClosesThePadAndEndsTheProgram()
+        Using program As New PadProgram
+            program.Click(program.Pad.EsciToolStripMenuItem)
+            Assert.True(program.Ended())
+            Assert.True(program.Pad.IsDisposed)
+        End Using
+    End Sub
+End Class
