@@ -288,6 +288,9 @@ Public Class frmPadGhost
     End Sub
 
     Private Sub EsciToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EsciToolStripMenuItem.Click
+        ' Mono's NotifyIcon does not join components, so closing the form leaves the icon to the
+        ' finalizer, which then keeps the ending program spinning.
+        NotifyIcon1.Dispose()
         Me.Close()
     End Sub
 

@@ -27,9 +27,6 @@ Friend Class PadProgram
         AddHandler Pad.Shown, Sub() shown = True
         AddHandler Pad.MouseEnter, Sub() enters += 1
         AddHandler Pad.MouseLeave, Sub() leaves += 1
-        ' Mono's NotifyIcon(IContainer) does not join the form's components, so the icon outlives
-        ' the closed pad until the process ends; the test host lives on, so it goes with the pad.
-        AddHandler Pad.FormClosed, Sub() Pad.NotifyIcon1.Dispose()
         box.Invoke(Sub() box.AcceptButton.PerformClick())
         WaitUntil(Function() shown)
     End Sub
@@ -101,7 +98,7 @@ Friend Class PadProgram
     End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        If programThread.IsAlive Then Pad.Invoke(Sub() Pad.Close())
+        If programThread.IsAlive Then Click(Pad.EsciToolStripMenuItem)
         Ended()
         IO.File.Delete(Log)
     End Sub

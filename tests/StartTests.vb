@@ -16,11 +16,14 @@ Public Class StartTests
     End Sub
 
     <Fact>
-    Public Sub EsciClosesThePadAndEndsTheProgram()
+    Public Sub EsciClosesThePadEndsTheProgramAndRemovesTheTrayIcon()
         Using program As New PadProgram
+            Dim iconGone As Boolean
+            AddHandler program.Pad.NotifyIcon1.Disposed, Sub() iconGone = True
             program.Click(program.Pad.EsciToolStripMenuItem)
             Assert.True(program.Ended())
             Assert.True(program.Pad.IsDisposed)
+            Assert.True(iconGone)
         End Using
     End Sub
 End Class
