@@ -9,7 +9,7 @@ Public Class KeyTests
             pad.Invoke(Sub() other.Show())
             frmPadGhost.SetForegroundWindow(other.Handle)
             program.EnterPad()
-            Dim keys = {pad.Button15, pad.Button12, pad.Button13, pad.Button17, pad.Button9, pad.Button14, pad.Button11, pad.Button7, pad.Button6, pad.Button4, pad.Button16, pad.Button5}
+            Dim keys = program.NumLockKeys().Concat({pad.Button16, pad.Button5})
             Dim press = Sub()
                             For Each key In keys
                                 ' A click activates the pad itself; the key gives the focus back.
@@ -32,18 +32,17 @@ Public Class KeyTests
     Public Sub NumLkSetsTheKeyboardStateAndFlipsLabelsAndColour()
         Using program As New PadProgram
             Dim pad = program.Pad
-            Dim labels = Function() String.Join(" ", {pad.Button15, pad.Button12, pad.Button13, pad.Button17, pad.Button9, pad.Button14, pad.Button11, pad.Button7, pad.Button6, pad.Button4}.Select(Function(b) b.Text))
             Dim numLockKeys = {"SetKeyboardState 0", "keybd_event 144 69 1 0", "keybd_event 144 69 3 0"}
 
             program.Click(pad.Button1)
             Assert.Equal(numLockKeys, program.LogLines())
             Assert.Equal(Color.LimeGreen, pad.Button1.ForeColor)
-            Assert.Equal("0 1 2 3 4 6 9 8 7 .", labels())
+            Assert.Equal("0 1 2 3 4 6 9 8 7 .", program.Labels())
 
             program.Click(pad.Button1)
             Assert.Equal(numLockKeys.Concat(numLockKeys), program.LogLines())
             Assert.Equal(Color.Red, pad.Button1.ForeColor)
-            Assert.Equal("Ins Fine Giù P.giù Sinistra Destra P.sù Sù Diagonale Canc", labels())
+            Assert.Equal("Ins Fine Giù P.giù Sinistra Destra P.sù Sù Diagonale Canc", program.Labels())
         End Using
     End Sub
 End Class

@@ -59,6 +59,15 @@ Friend Class PadProgram
         Pad.Invoke(Sub() item.PerformClick())
     End Sub
 
+    ''' <summary>The ten keys whose label follows Num Lock, from Ins to Canc.</summary>
+    Friend Function NumLockKeys() As Button()
+        Return {Pad.Button15, Pad.Button12, Pad.Button13, Pad.Button17, Pad.Button9, Pad.Button14, Pad.Button11, Pad.Button7, Pad.Button6, Pad.Button4}
+    End Function
+
+    Friend Function Labels() As String
+        Return String.Join(" ", NumLockKeys().Select(Function(key) key.Text))
+    End Function
+
     Friend Function LogLines() As String()
         Return IO.File.ReadAllLines(Log)
     End Function

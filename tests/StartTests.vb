@@ -10,8 +10,7 @@ Public Class StartTests
             Assert.Equal({"Blocca/Sblocca", "Velocità animazione", "Info su...", "Esci"},
                          pad.NotifyIcon1.ContextMenuStrip.Items.Cast(Of ToolStripItem).Select(Function(i) i.Text))
             Assert.Equal(Color.Red, pad.Button1.ForeColor)
-            Assert.Equal({"Ins", "Fine", "Giù", "P.giù", "Sinistra", "Destra", "P.sù", "Sù", "Diagonale", "Canc"},
-                         {pad.Button15, pad.Button12, pad.Button13, pad.Button17, pad.Button9, pad.Button14, pad.Button11, pad.Button7, pad.Button6, pad.Button4}.Select(Function(b) b.Text))
+            Assert.Equal("Ins Fine Giù P.giù Sinistra Destra P.sù Sù Diagonale Canc", program.Labels())
         End Using
     End Sub
 
