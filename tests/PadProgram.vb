@@ -89,6 +89,11 @@ Friend Class PadProgram
         Park()
     End Sub
 
+    ''' <summary>Waits for the slide-out to end with the pad at x.</summary>
+    Friend Sub WaitForSlideOut(ByVal x As Integer)
+        WaitUntil(Function() Pad.Location.X = x AndAlso Not Pad.Timer4.Enabled)
+    End Sub
+
     Friend Sub EnterPad()
         Dim before = enters
         MoveTo(Pad.Location + New Size(4, 4))

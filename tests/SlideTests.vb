@@ -30,7 +30,7 @@ Public Class SlideTests
 
             program.LeavePad()
             Dim clock = Stopwatch.StartNew()
-            PadProgram.WaitUntil(Function() pad.Location.X = program.Start AndAlso Not pad.Timer4.Enabled)
+            program.WaitForSlideOut(program.Start)
             Assert.InRange(clock.ElapsedMilliseconds, 2900, 6000)
 
             ' Back in its place, the pad slides in again from the edge.
@@ -49,7 +49,7 @@ Public Class SlideTests
                 Assert.Equal(program.Start - speed.Item2, pad.Location.X)
                 program.EnterPad()
                 program.LeavePad()
-                PadProgram.WaitUntil(Function() pad.Location.X = program.Start AndAlso Not pad.Timer4.Enabled)
+                program.WaitForSlideOut(program.Start)
             Next
         End Using
     End Sub
@@ -70,7 +70,7 @@ Public Class SlideTests
             Assert.True(pad.Timer2.Enabled)
             program.EnterPad()
             program.LeavePad()
-            PadProgram.WaitUntil(Function() pad.Location.X = program.Area.Width - 176 + 189 AndAlso Not pad.Timer4.Enabled)
+            program.WaitForSlideOut(program.Area.Width - 176 + 189)
         End Using
     End Sub
 End Class
