@@ -9,7 +9,7 @@ Public Class frmPadGhost
     Declare Auto Function GetForegroundWindow Lib "user32.dll" () As Integer
 
     Declare Auto Function GetKeyboardState Lib "user32.dll" Alias "GetKeyboardState" (ByVal pbKeyState As Byte) As Long
-    Declare Auto Function SetKeyboardState Lib "user32.dll" Alias "SetKeyboardState" (ByVal lppbKeyState As Byte) As Long
+    Declare Auto Function SetKeyboardState Lib "user32.dll" Alias "SetKeyboardState" (ByVal lppbKeyState() As Byte) As Long
 
     Private Const VK_NUMLOCK = &H90
     Private Const KEYEVENTF_EXTENDEDKEY = &H1
@@ -106,6 +106,7 @@ Public Class frmPadGhost
         SetForegroundWindow(HandleWindow)
         ' Enter is sent as the same virtual key whether Num Lock is on or off.
         keybd_event(13, 0, 0, 0)
+        keybd_event(13, 0, KEYEVENTF_KEYUP, 0)
     End Sub
     Private Sub Button15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button15.Click
         SetForegroundWindow(HandleWindow)
@@ -115,6 +116,7 @@ Public Class frmPadGhost
             ' When Num Lock is off, the navigation key is sent as a virtual-key code (here Insert)
             ' instead of a digit.
             keybd_event(45, 0, 0, 0)
+            keybd_event(45, 0, KEYEVENTF_KEYUP, 0)
         End If
     End Sub
     Private Sub Button17_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button17.Click
@@ -123,6 +125,7 @@ Public Class frmPadGhost
             SendKeys.SendWait("3")
         Else
             keybd_event(34, 0, 0, 0)
+            keybd_event(34, 0, KEYEVENTF_KEYUP, 0)
         End If
     End Sub
     Private Sub Button13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button13.Click
@@ -131,6 +134,7 @@ Public Class frmPadGhost
             SendKeys.SendWait("2")
         Else
             keybd_event(40, 0, 0, 0)
+            keybd_event(40, 0, KEYEVENTF_KEYUP, 0)
         End If
     End Sub
     Private Sub Button12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button12.Click
@@ -139,6 +143,7 @@ Public Class frmPadGhost
             SendKeys.SendWait("1")
         Else
             keybd_event(35, 0, 0, 0)
+            keybd_event(35, 0, KEYEVENTF_KEYUP, 0)
         End If
     End Sub
     Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button9.Click
@@ -147,6 +152,7 @@ Public Class frmPadGhost
             SendKeys.SendWait("4")
         Else
             keybd_event(37, 0, 0, 0)
+            keybd_event(37, 0, KEYEVENTF_KEYUP, 0)
         End If
     End Sub
     Private Sub Button10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button10.Click
@@ -159,6 +165,7 @@ Public Class frmPadGhost
             SendKeys.SendWait("6")
         Else
             keybd_event(39, 0, 0, 0)
+            keybd_event(39, 0, KEYEVENTF_KEYUP, 0)
         End If
     End Sub
     Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
@@ -167,6 +174,7 @@ Public Class frmPadGhost
             SendKeys.SendWait("7")
         Else
             keybd_event(36, 0, 0, 0)
+            keybd_event(36, 0, KEYEVENTF_KEYUP, 0)
         End If
     End Sub
     Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click
@@ -175,6 +183,7 @@ Public Class frmPadGhost
             SendKeys.SendWait("8")
         Else
             keybd_event(38, 0, 0, 0)
+            keybd_event(38, 0, KEYEVENTF_KEYUP, 0)
         End If
 
     End Sub
@@ -184,6 +193,7 @@ Public Class frmPadGhost
             SendKeys.SendWait("9")
         Else
             keybd_event(33, 0, 0, 0)
+            keybd_event(33, 0, KEYEVENTF_KEYUP, 0)
         End If
     End Sub
     Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button8.Click
@@ -195,6 +205,7 @@ Public Class frmPadGhost
         ' The plus key goes through keybd_event because SendKeys reads "+" as the Shift modifier,
         ' not as a literal plus.
         keybd_event(107, 0, 0, 0)
+        keybd_event(107, 0, KEYEVENTF_KEYUP, 0)
     End Sub
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
         SetForegroundWindow(HandleWindow)
@@ -202,6 +213,7 @@ Public Class frmPadGhost
             SendKeys.SendWait(".")
         Else
             keybd_event(46, 0, 0, 0)
+            keybd_event(46, 0, KEYEVENTF_KEYUP, 0)
         End If
     End Sub
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
@@ -218,7 +230,7 @@ Public Class frmPadGhost
             NumLock = False
             Button1.ForeColor = Color.Red
             KeyState(VK_NUMLOCK) = 1
-            SetKeyboardState(KeyState(0))
+            SetKeyboardState(KeyState)
             ' A full press and release of Num Lock is sent with the extended flag. Both branches
             ' send the same keys and differ only in labels and colour.
             keybd_event(VK_NUMLOCK, &H45, KEYEVENTF_EXTENDEDKEY Or 0, 0)
@@ -239,7 +251,7 @@ Public Class frmPadGhost
             NumLock = True
             Button1.ForeColor = Color.LimeGreen
             KeyState(VK_NUMLOCK) = 1
-            SetKeyboardState(KeyState(0))
+            SetKeyboardState(KeyState)
             keybd_event(VK_NUMLOCK, &H45, KEYEVENTF_EXTENDEDKEY Or 0, 0)
             keybd_event(VK_NUMLOCK, &H45, KEYEVENTF_EXTENDEDKEY Or KEYEVENTF_KEYUP, 0)
 
@@ -263,9 +275,15 @@ Public Class frmPadGhost
         If Timer2.Enabled = True Then
             Bloccato = True
             Timer2.Stop()
+            ' A slide that is running or waiting stops too, or it would move the pinned pad.
+            Timer1.Stop()
+            Timer3.Stop()
+            Timer4.Stop()
             z = 0
             ' Pinning puts the pad in view at a fixed offset from the right edge. Bloccato then
             ' keeps MouseLeave from starting the slide-out.
+            ' The pinned pad is in view, so once unpinned the edge must not slide it further in.
+            out = 1
             Me.Location = New Point(My.Computer.Screen.WorkingArea.Width - 176, Me.Location.Y)
         Else
             Timer2.Start()

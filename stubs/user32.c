@@ -7,6 +7,7 @@
 #include <stdint.h>
 #include <stdio.h>
 #include <stdlib.h>
+#include <string.h>
 #include <X11/Xlib.h>
 
 static Display *display(void)
@@ -57,8 +58,13 @@ void keybd_event(uint8_t bVk, uint8_t bScan, int32_t dwFlags, int32_t dwExtraInf
     log_line("keybd_event %u %u %d %d", bVk, bScan, dwFlags, dwExtraInfo);
 }
 
-int64_t SetKeyboardState(uint8_t lppbKeyState)
+/* Writes the keys whose state is set, as "SetKeyboardState 144=1". */
+int64_t SetKeyboardState(const uint8_t *lppbKeyState)
 {
-    log_line("SetKeyboardState %u", lppbKeyState);
+    char line[2100] = "SetKeyboardState";
+    for (int key = 0; key < 256; key++)
+        if (lppbKeyState[key])
+            sprintf(line + strlen(line), " %d=%u", key, lppbKeyState[key]);
+    log_line("%s", line);
     return 1;
 }

@@ -19,12 +19,12 @@ Public Class KeyTests
                             Next
                         End Sub
             press()
-            Assert.Equal({45, 35, 40, 34, 37, 39, 33, 38, 36, 46, 13, 107}.Select(Function(code) "keybd_event " & code & " 0 0 0"), program.LogLines())
+            Assert.Equal({45, 35, 40, 34, 37, 39, 33, 38, 36, 46, 13, 107}.SelectMany(Function(code) {"keybd_event " & code & " 0 0 0", "keybd_event " & code & " 0 2 0"}), program.LogLines())
 
             program.Click(pad.Button1)
             IO.File.WriteAllText(program.Log, "")
             press()
-            Assert.Equal({"keybd_event 13 0 0 0", "keybd_event 107 0 0 0"}, program.LogLines())
+            Assert.Equal({"keybd_event 13 0 0 0", "keybd_event 13 0 2 0", "keybd_event 107 0 0 0", "keybd_event 107 0 2 0"}, program.LogLines())
         End Using
     End Sub
 
@@ -32,7 +32,7 @@ Public Class KeyTests
     Public Sub NumLkSetsTheKeyboardStateAndFlipsLabelsAndColour()
         Using program As New PadProgram
             Dim pad = program.Pad
-            Dim numLockKeys = {"SetKeyboardState 0", "keybd_event 144 69 1 0", "keybd_event 144 69 3 0"}
+            Dim numLockKeys = {"SetKeyboardState 144=1", "keybd_event 144 69 1 0", "keybd_event 144 69 3 0"}
 
             program.Click(pad.Button1)
             Assert.Equal(numLockKeys, program.LogLines())

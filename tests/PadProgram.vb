@@ -89,6 +89,14 @@ Friend Class PadProgram
         Park()
     End Sub
 
+    ''' <summary>Brings the pointer to the edge and waits for two of its checks.</summary>
+    Friend Sub TouchEdge()
+        Dim ticks As Integer
+        AddHandler Pad.Timer2.Tick, Sub() ticks += 1
+        MoveTo(New Point(Area.Width - 1, 10))
+        WaitUntil(Function() ticks >= 2)
+    End Sub
+
     ''' <summary>Waits for the slide-out to end with the pad at x.</summary>
     Friend Sub WaitForSlideOut(ByVal x As Integer)
         WaitUntil(Function() Pad.Location.X = x AndAlso Not Pad.Timer4.Enabled)

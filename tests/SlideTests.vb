@@ -8,10 +8,7 @@ Public Class SlideTests
             Assert.Equal(program.Start - 189, pad.Location.X)
 
             ' While the pad is out, the edge does not start the slide again.
-            Dim ticks As Integer
-            AddHandler pad.Timer2.Tick, Sub() ticks += 1
-            PadProgram.MoveTo(New Point(program.Area.Width - 1, 10))
-            PadProgram.WaitUntil(Function() ticks >= 2)
+            program.TouchEdge()
             Assert.False(pad.Timer1.Enabled)
             Assert.Equal(program.Start - 189, pad.Location.X)
         End Using
@@ -58,19 +55,41 @@ Public Class SlideTests
     Public Sub PinKeepsThePadInViewUntilItIsUnpinned()
         Using program As New PadProgram
             Dim pad = program.Pad
-            program.SlideIn()
-            program.Click(pad.BloccaSbloccaToolStripMenuItem)
+            Dim pinned = program.Area.Width - 176
+            Dim pin = Sub()
+                          program.Click(pad.BloccaSbloccaToolStripMenuItem)
+                          Assert.Equal(pinned, pad.Location.X)
+                      End Sub
+            pin()
             Assert.False(pad.Timer2.Enabled)
-            Assert.Equal(program.Area.Width - 176, pad.Location.X)
             program.EnterPad()
             program.LeavePad()
             Assert.False(pad.Timer3.Enabled)
 
+            ' Unpinned, the pad in view does not slide further in from the edge.
             program.Click(pad.BloccaSbloccaToolStripMenuItem)
             Assert.True(pad.Timer2.Enabled)
+            program.TouchEdge()
+            Assert.Equal(pinned, pad.Location.X)
+
+            ' Pinned while the slide-out waits, the pad stays.
             program.EnterPad()
             program.LeavePad()
-            program.WaitForSlideOut(program.Area.Width - 176 + 189)
+            pin()
+            Threading.Thread.Sleep(3500)
+            Assert.Equal(pinned, pad.Location.X)
+
+            program.Click(pad.BloccaSbloccaToolStripMenuItem)
+            program.EnterPad()
+            program.LeavePad()
+            program.WaitForSlideOut(pinned + 189)
+
+            ' Pinned while the slide-in runs, the pad stops in its pinned place.
+            PadProgram.MoveTo(New Point(program.Area.Width - 1, 10))
+            PadProgram.WaitUntil(Function() pad.Timer1.Enabled)
+            pin()
+            PadProgram.WaitUntil(Function() Not pad.Timer1.Enabled)
+            Assert.Equal(pinned, pad.Location.X)
         End Using
     End Sub
 End Class
