@@ -280,10 +280,10 @@ Public Class frmPadGhost
             Timer3.Stop()
             Timer4.Stop()
             z = 0
-            ' Pinning puts the pad in view at a fixed offset from the right edge. Bloccato then
-            ' keeps MouseLeave from starting the slide-out.
             ' The pinned pad is in view, so once unpinned the edge must not slide it further in.
             out = 1
+            ' Pinning puts the pad in view at a fixed offset from the right edge. Bloccato then
+            ' keeps MouseLeave from starting the slide-out.
             Me.Location = New Point(My.Computer.Screen.WorkingArea.Width - 176, Me.Location.Y)
         Else
             Timer2.Start()
