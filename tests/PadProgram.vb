@@ -21,7 +21,7 @@ Friend Class PadProgram
         programThread.SetApartmentState(Threading.ApartmentState.STA)
         programThread.Start()
         Dim box = WaitForForm("Informazioni")
-        Pad = Application.OpenForms.OfType(Of frmPadGhost)().Single()
+        Pad = box.Invoke(Function() Application.OpenForms.OfType(Of frmPadGhost)().Single())
         Area = Pad.Invoke(Function() Screen.PrimaryScreen.WorkingArea)
         Dim shown As Boolean
         AddHandler Pad.Shown, Sub() shown = True
@@ -48,7 +48,11 @@ Friend Class PadProgram
     Friend Shared Function WaitForForm(ByVal text As String) As Form
         Dim found As Form = Nothing
         WaitUntil(Function()
-                      found = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.Text = text AndAlso f.Visible)
+                      Try
+                          found = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.Text = text AndAlso f.Visible)
+                      Catch changing As InvalidOperationException
+                          ' The program's thread opened or closed a form during the look; look again.
+                      End Try
                       Return found IsNot Nothing
                   End Function)
         Return found
